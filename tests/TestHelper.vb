@@ -51,13 +51,16 @@ Friend Module TestHelper
         Return strFile
     End Function
 
-    ''' <summary>3 問の CSV を [CSV] 0～3 の設定で開き、Form1 に一覧を作る（メニューの「CSVを開く」と同じ流れ）</summary>
-    Friend Sub OpenThreeCsv()
-        UseIni("[CSV]", "BunruiA=0", "BunruiB=1", "Mondai_=2", "Seikai_=3")
+    ''' <summary>
+    ''' 3 問の CSV を [CSV] 0～3 と追加の設定で開き、Form1 に一覧を作る（メニューの「CSVを開く」と同じ流れ）
+    ''' </summary>
+    Friend Function OpenThreeCsv(ParamArray strIniLines() As String) As String
+        Dim strIni As String = UseIni({"[CSV]", "BunruiA=0", "BunruiB=1", "Mondai_=2", "Seikai_=3"}.Concat(strIniLines).ToArray())
         Dim strCsv As String = WriteSJis("q.csv", "地理,日本,日本の首都は？,東京", "地理,世界,フランスの首都は？,パリ", "算数,計算,1+1は？,2")
         Assert.True(Forms.Form2.csvFileModeExe(strCsv))
         Forms.Form1.setForm1Grid()
-    End Sub
+        Return strIni
+    End Function
 
     ''' <summary>グリッドの全セルを文字列で取り出す</summary>
     Friend Function Cells(dgv As DataGridView) As String()()
