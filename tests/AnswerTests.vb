@@ -62,7 +62,7 @@ Public Class AnswerTests
         OpenFour("WavMaru=" & strMaru, "WavBatu=" & strBatu)
 
         Answer(1, Forms.Form1.Button1)
-        Dim bytOut As Byte() = WaitForOutput(strOut)
+        Dim bytOut As Byte() = WaitForFile(strOut)
         Assert.Equal(BitConverter.GetBytes(CShort(-1000)), bytOut.Take(2).ToArray())
     End Sub
 
@@ -154,14 +154,5 @@ Public Class AnswerTests
             Next
         End Using
         Return strFile
-    End Function
-
-    Private Function WaitForOutput(strOut As String) As Byte()
-        For intTry As Integer = 1 To 50
-            If File.Exists(strOut) AndAlso New FileInfo(strOut).Length > 0 Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
-        Threading.Thread.Sleep(300)
-        Return File.ReadAllBytes(strOut)
     End Function
 End Class

@@ -38,7 +38,7 @@ Public Class RightClickTests
         Forms.Form1.Show()
         Forms.Form1.RichTextBox1.Select(0, 4)
         Forms.Form1.検索ToolStripMenuItem.PerformClick()
-        Assert.Equal(strDir & "/q=%E6%97%A5%E6%9C%AC%E3%81%AE%E9%A6%96", WaitForFile(strOut, Text.Encoding.UTF8))
+        Assert.Equal(strDir & "/q=%E6%97%A5%E6%9C%AC%E3%81%AE%E9%A6%96", Text.Encoding.UTF8.GetString(WaitForFile(strOut)))
     End Sub
 
     <Fact>
@@ -50,7 +50,7 @@ Public Class RightClickTests
         OpenThreeCsv("[Default]", "Gaibu=" & strScript, "Gaibu_1=-f %TEXT_FILE%")
         Forms.Form1.Show()
         Forms.Form1.外部実行ToolStripMenuItem.PerformClick()
-        Assert.Equal("日本の首都は？", WaitForFile(strCopy, SJis))
+        Assert.Equal("日本の首都は？", SJis.GetString(WaitForFile(strCopy)))
 
         File.Delete(strCopy)
         Forms.Form1.DataGridView1.CurrentCell = Forms.Form1.DataGridView1.Rows(1).Cells(1)
@@ -60,7 +60,7 @@ Public Class RightClickTests
         WindowsApplication1.comCls1.PutIni("Default", "Gaibu_AutoFlag", "1", WindowsApplication1.comCls1.pstrIniFilePath)
         Forms.Form1.iniSaiSetting()
         Forms.Form1.DataGridView1.CurrentCell = Forms.Form1.DataGridView1.Rows(2).Cells(1)
-        Assert.Equal("1+1は？", WaitForFile(strCopy, SJis))
+        Assert.Equal("1+1は？", SJis.GetString(WaitForFile(strCopy)))
     End Sub
 
     <Fact>
@@ -99,13 +99,4 @@ Public Class RightClickTests
         File.WriteAllText(strFile, "#!/bin/sh" & vbLf & strBody & vbLf)
         Process.Start("chmod", "+x """ & strFile & """").WaitForExit()
     End Sub
-
-    Private Function WaitForFile(strFile As String, objEncoding As Text.Encoding) As String
-        For intTry As Integer = 1 To 50
-            If File.Exists(strFile) Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
-        Threading.Thread.Sleep(200)
-        Return File.ReadAllText(strFile, objEncoding)
-    End Function
 End Class

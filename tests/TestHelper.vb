@@ -62,6 +62,16 @@ Friend Module TestHelper
         Return strIni
     End Function
 
+    ''' <summary>別のプロセスやスレッドが書くファイルを待って読む</summary>
+    Friend Function WaitForFile(strFile As String) As Byte()
+        For intTry As Integer = 1 To 50
+            If File.Exists(strFile) AndAlso New FileInfo(strFile).Length > 0 Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Threading.Thread.Sleep(300)
+        Return File.ReadAllBytes(strFile)
+    End Function
+
     ''' <summary>グリッドの全セルを文字列で取り出す</summary>
     Friend Function Cells(dgv As DataGridView) As String()()
         Return dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value)).ToArray()).ToArray()
