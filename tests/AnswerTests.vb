@@ -4,14 +4,8 @@ Imports System.IO
 Public Class AnswerTests
     ''' <summary>2 分類 4 問を開き、解答ボタンの文字を設定して Form1 を表示する</summary>
     Private Function OpenFour(ParamArray strIniLines() As String) As String
-        Dim strIni As String = UseIni({"[CSV]", "BunruiA=0", "BunruiB=1", "Mondai_=2", "Seikai_=3",
-            "[Default]", "Button1Text=東京", "Button2Text=パリ", "Button3Text=2"}.Concat(strIniLines).ToArray())
-        Dim strCsv As String = WriteSJis("q.csv", "地理,日本,日本の首都は？,東京", "地理,世界,フランスの首都は？,パリ",
-                                         "算数,計算,1+1は？,2", "算数,計算,2+2は？,4")
-        Forms.Form1.Show()
-        Assert.True(Forms.Form2.csvFileModeExe(strCsv))
-        Forms.Form1.setForm1Grid()
-        Return strIni
+        Return OpenCsv({"地理,日本,日本の首都は？,東京", "地理,世界,フランスの首都は？,パリ", "算数,計算,1+1は？,2", "算数,計算,2+2は？,4"},
+                       {"[Default]", "Button1Text=東京", "Button2Text=パリ", "Button3Text=2"}.Concat(strIniLines).ToArray())
     End Function
 
     ''' <summary>利用者と同じく一覧の行を選び、解答ボタンを押す</summary>

@@ -9,7 +9,6 @@ Public Class RightClickTests
     <Fact>
     Public Sub ColorShortcuts_FollowMouseClickSettingAndColourTheSelection()
         OpenThreeCsv("[MouseClick]", "COLOR1=#FF0000", "COLOR2=", "B_COLOR2=#FFFF00")
-        Forms.Form1.Show()
         Dim objItems As ToolStripItem() = ColorItems()
         Assert.Equal(2, objItems.Length)
 
@@ -35,7 +34,6 @@ Public Class RightClickTests
         Dim strOut As String = Path.Combine(strDir, "opened.txt")
         WriteScript(Path.Combine(strDir, "q=%E6%97%A5%E6%9C%AC%E3%81%AE%E9%A6%96"), "printf '%s' ""$0"" > """ & strOut & """")
         OpenThreeCsv("[Default]", "SearchEngine=" & strDir & "/q=")
-        Forms.Form1.Show()
         Forms.Form1.RichTextBox1.Select(0, 4)
         Forms.Form1.検索ToolStripMenuItem.PerformClick()
         Assert.Equal(strDir & "/q=%E6%97%A5%E6%9C%AC%E3%81%AE%E9%A6%96", Text.Encoding.UTF8.GetString(WaitForFile(strOut)))
@@ -48,7 +46,6 @@ Public Class RightClickTests
         Dim strScript As String = Path.Combine(strDir, "copy.sh")
         WriteScript(strScript, "cp ""$2"" """ & strCopy & """")
         OpenThreeCsv("[Default]", "Gaibu=" & strScript, "Gaibu_1=-f %TEXT_FILE%")
-        Forms.Form1.Show()
         Forms.Form1.外部実行ToolStripMenuItem.PerformClick()
         Assert.Equal("日本の首都は？", SJis.GetString(WaitForFile(strCopy)))
 
@@ -66,7 +63,6 @@ Public Class RightClickTests
     <Fact>
     Public Sub Load_ShowsTheRtfFileChosenInTheDialog()
         OpenThreeCsv()
-        Forms.Form1.Show()
         Dim strRtf As String = Path.Combine(NewDir(), "q.rtf")
         File.WriteAllText(strRtf, "{\rtf1\ansi{\fonttbl{\f0 Arial;}}\f0 loaded {\b text}\par}")
         ' ダイアログが開いたら、利用者と同じく RTF の種類を選び、ファイル名を入れて開く

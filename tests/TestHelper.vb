@@ -52,14 +52,20 @@ Friend Module TestHelper
     End Function
 
     ''' <summary>
-    ''' 3 問の CSV を [CSV] 0～3 と追加の設定で開き、Form1 に一覧を作る（メニューの「CSVを開く」と同じ流れ）
+    ''' Form1 を表示し、CSV を [CSV] 0～3 と追加の設定で開いて一覧を作る（メニューの「CSVを開く」と同じ流れ）
     ''' </summary>
-    Friend Function OpenThreeCsv(ParamArray strIniLines() As String) As String
+    Friend Function OpenCsv(strRows() As String, ParamArray strIniLines() As String) As String
         Dim strIni As String = UseIni({"[CSV]", "BunruiA=0", "BunruiB=1", "Mondai_=2", "Seikai_=3"}.Concat(strIniLines).ToArray())
-        Dim strCsv As String = WriteSJis("q.csv", "地理,日本,日本の首都は？,東京", "地理,世界,フランスの首都は？,パリ", "算数,計算,1+1は？,2")
+        Dim strCsv As String = WriteSJis("q.csv", strRows)
+        Forms.Form1.Show()
         Assert.True(Forms.Form2.csvFileModeExe(strCsv))
         Forms.Form1.setForm1Grid()
         Return strIni
+    End Function
+
+    ''' <summary>3 問の CSV を開く</summary>
+    Friend Function OpenThreeCsv(ParamArray strIniLines() As String) As String
+        Return OpenCsv({"地理,日本,日本の首都は？,東京", "地理,世界,フランスの首都は？,パリ", "算数,計算,1+1は？,2"}, strIniLines)
     End Function
 
     ''' <summary>別のプロセスやスレッドが書くファイルを待って読む</summary>
