@@ -242,7 +242,7 @@ Public Class Form1
     End Sub
 
     Private Sub オプションToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles オプションToolStripMenuItem.Click
-        Form3.ShowDialog()
+        Form3.Show()
     End Sub
 
     '//////////////////////////////////

@@ -4,13 +4,16 @@ Public Class OptionTests
     Public Sub Save_WritesIniAndAppliesToForm1AfterRestart()
         Dim strIni As String = UseIni()
         Forms.Form1.Show()
-        Forms.Form3.Show()
+        Forms.Form1.オプションToolStripMenuItem.PerformClick()
         Assert.Equal("1", Forms.Form3.TextBox1.Text)
         Forms.Form3.TextBox1.Text = "ア"
         Forms.Form3.TextBox6.Text = "^■(.+)"
         Forms.Form3.Button1.PerformClick()
         Assert.False(Forms.Form3.Visible)
         Assert.Equal("ア", Forms.Form1.Button1.Text)
+        ' メイン画面は操作できるまま：表示 → 一覧 が開く
+        Forms.Form1.一覧ToolStripMenuItem.PerformClick()
+        Assert.True(Forms.Form2.Visible)
         Assert.Equal("^■(.+)", WindowsApplication1.comCls1.GetIni("TXT", "TXT_TargetSep1", "", strIni))
 
         ' 再起動：新しい Form1 も保存した値を読む
