@@ -62,6 +62,10 @@ Public Class AnswerTests
 
     <Fact>
     Public Sub ModeSwitchAndRecord_StoreQuestionAndExplanationWithColours()
+        ' 問題を開く前（Form1 の一覧に行がない）の記録は何もしない
+        UseIni()
+        Forms.Form2.Button1_Click(Nothing, Nothing)
+        Forms.Form2.Button3_Click(Nothing, Nothing)
         OpenFour()
         With Forms.Form1
             .RichTextBox1.Text = "edited question"
