@@ -372,8 +372,8 @@ Public Class comCls1
         Console.WriteLine(dirBase.MakeRelativeUri(uriSample).ToString())
 
         ' MakeRelativeUri escapes characters and uses "/". For example, "b%20c/d.txt" becomes "b
-        ' c\d.txt".
-        Dim ret As String = UrlDecode(uriRelative.ToString(), Encoding.UTF8).Replace("/"c, "\"c)
+        ' c\d.txt". A plus sign in a path is a plus sign, so it is kept from UrlDecode's space.
+        Dim ret As String = UrlDecode(uriRelative.ToString().Replace("+", "%2B"), Encoding.UTF8).Replace("/"c, "\"c)
         Return ret
     End Function
 
@@ -430,9 +430,10 @@ Public Class comCls1
                 b = &H20
                 result(result.Length - 1) = b
             Else
-                'その他の文字
-                b = enc.GetBytes(CStr(a))(0)
-                result(result.Length - 1) = b
+                'その他の文字（複数バイトの文字は全バイト）
+                Dim bytChar As Byte() = enc.GetBytes(CStr(a))
+                ReDim Preserve result(result.Length + bytChar.Length - 2)
+                bytChar.CopyTo(result, result.Length - bytChar.Length)
             End If
         Next
         Return enc.GetString(result.ToArray(), 0, result.Count())

@@ -78,4 +78,11 @@ Public Class FileTests
         Assert.True(Forms.Form2.csvFileModeExe(strCsv))
         Assert.Equal(strBefore, Cells(Forms.Form2.DataGridView1))
     End Sub
+
+    <Fact>
+    Public Sub SoutaiPath_KeepsJapaneseNamesAndPlusSigns()
+        Dim strDir As String = NewDir() & Path.DirectorySeparatorChar
+        Dim strFile As String = Path.Combine(strDir, "日本", "a+b.txt")
+        Assert.Equal("日本\a+b.txt", New WindowsApplication1.comCls1().getSoutaiPath(strDir, strFile))
+    End Sub
 End Class
