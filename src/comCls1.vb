@@ -187,6 +187,8 @@ Public Class comCls1
 
         Dim s As String
         For y As Integer = 0 To dg.Rows.Count - 1
+            '新規行（入力用の空行）は書かない
+            If dg.Rows(y).IsNewRow Then Exit For
             dt.Rows.Add()
             For x As Integer = 0 To dg.Columns.Count - 1
                 s = CStr(dg.Item(x, y).Value)
@@ -599,6 +601,11 @@ Public Class comCls1
             End If
 
             Me.Text = strText
+        End Sub
+
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing Then Me._timer.Dispose()
+            MyBase.Dispose(disposing)
         End Sub
     End Class
 
