@@ -183,7 +183,6 @@ Public Class Form1
     '//////////////////////////////////
     ''' <summary>記録クリック処理（表示中のリッチテキストを保存）</summary>
     Private Sub btnKiroku_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKiroku.Click
-        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         If comCls1.pMode_Form1 = comCls1.stcMode_Form1.Mondai Then
             Form2.Button1_Click(Nothing, Nothing)
         Else

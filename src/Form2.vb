@@ -303,11 +303,11 @@ L0:
     End Function
     Public Sub Button1_Click(sender As Object, e As EventArgs, Optional intQuewNo As Integer = -1) Handles Button1.Click
         Dim dataIndexOutTarget As Integer = 6
+        ' With no current cell in Form1's grid there is no question to store into.
+        If Form1.DataGridView1.CurrentCell Is Nothing Then Exit Sub
         Dim strRtf As String
         strRtf = comCls1.ConvTextFrRtf(Form1.RichTextBox1)
 
-        ' With no current cell in Form1's grid there is no question to store into.
-        If Form1.DataGridView1.CurrentCell Is Nothing Then Exit Sub
         Dim row As Integer = Form1.DataGridView1.CurrentCell.RowIndex
         ' Column 0 of Form1's current row holds a 1-based number, so 1 becomes grid row 0. An
         ' intQuewNo other than -1 is already 0-based and wins.
@@ -322,9 +322,9 @@ L0:
     Public Sub Button3_Click(sender As Object, e As EventArgs, Optional intQuewNo As Integer = -1) Handles Button3.Click
         ' Column 7 takes the second rich-text answer; Button1 writes column 6.
         Dim dataIndexOutTarget As Integer = 7
+        If Form1.DataGridView1.CurrentCell Is Nothing Then Exit Sub
         Dim strRtf As String
         strRtf = comCls1.ConvTextFrRtf(Form1.RichTextBox1)
-        If Form1.DataGridView1.CurrentCell Is Nothing Then Exit Sub
         Dim row As Integer = Form1.DataGridView1.CurrentCell.RowIndex
         Dim intIndex As Integer = Form1.DataGridView1.Rows(row).Cells(0).Value - 1
         If intQuewNo <> -1 Then intIndex = intQuewNo
