@@ -43,8 +43,7 @@ Public Class Form3
         Call zenpanSetPut()
         Call txtSetPut()
         Call csvSetPut()
-        ' Despite the name, this writes the colour settings.
-        Call colorPutGet()
+        Call colorSetPut()
         Call ClickSetPut()
         ' 初期設定
         Call Form1.iniSaiSetting()
@@ -119,9 +118,7 @@ Public Class Form3
         comCls1.PutIni("Default", "WavBatu", TextBox16.Text, comCls1.pstrIniFilePath)
 
         '③
-        Dim wkAutoFlg As Boolean
-        wkAutoFlg = CheckBox1.Checked
-        If wkAutoFlg Then
+        If CheckBox1.Checked Then
             ' Written as 1 or 0, which matches the numeric test used when reading.
             comCls1.PutIni("Default", "Gaibu_AutoFlag", 1, comCls1.pstrIniFilePath)
         Else
@@ -130,16 +127,13 @@ Public Class Form3
         comCls1.PutIni("Default", "Gaibu", TextBox17.Text, comCls1.pstrIniFilePath)
         comCls1.PutIni("Default", "Gaibu_1", TextBox18.Text, comCls1.pstrIniFilePath)
 
-        Dim wkCheck2 As Boolean
-        wkCheck2 = True
-        ' wkCheck2 is always True, so each test simply asks whether the box is ticked. The
-        ' both-ticked test must come first; otherwise state 2 would be caught by the next branch
-        ' and saved as 1.
-        If wkCheck2 = (CheckBox2.Checked AndAlso CheckBox3.Checked) Then
+        ' The both-ticked test must come first; otherwise state 2 would be caught by the next
+        ' branch and saved as 1.
+        If CheckBox2.Checked AndAlso CheckBox3.Checked Then
             comCls1.PutIni("Default", "BunruiCheck", 2, comCls1.pstrIniFilePath)
-        ElseIf wkCheck2 = CheckBox2.Checked Then
+        ElseIf CheckBox2.Checked Then
             comCls1.PutIni("Default", "BunruiCheck", 1, comCls1.pstrIniFilePath)
-        ElseIf wkCheck2 = CheckBox3.Checked Then
+        ElseIf CheckBox3.Checked Then
             comCls1.PutIni("Default", "BunruiCheck", 3, comCls1.pstrIniFilePath)
         Else
             comCls1.PutIni("Default", "BunruiCheck", 0, comCls1.pstrIniFilePath)
@@ -222,11 +216,9 @@ Public Class Form3
     '//////////////////////////////////
     ''' <summary>文字色設定読込処理</summary>
     Private Sub colorSetGet()
-        Dim wkAutoFlg As String
         ' XMLCHECK is saved as the strings "1" and "0", and here it is compared as a string. Only
         ' the exact text "1" ticks the box.
-        wkAutoFlg = comCls1.GetIni("COLOR", "XMLCHECK", 0, comCls1.pstrIniFilePath)
-        If wkAutoFlg = CStr(1) Then
+        If comCls1.GetIni("COLOR", "XMLCHECK", 0, comCls1.pstrIniFilePath) = "1" Then
             chkColorSetXml.Checked = True   ' 値：１有効である
         Else
             ' その他：全般な無効
@@ -276,11 +268,9 @@ Public Class Form3
 
     '//////////////////////////////////
     ''' <summary>文字色設定保存処理</summary>
-    Private Sub colorPutGet()
-        Dim wkAutoFlg As Boolean
+    Private Sub colorSetPut()
         ' XMLにて文字色を設定できるようにする
-        wkAutoFlg = chkColorSetXml.Checked
-        If wkAutoFlg Then
+        If chkColorSetXml.Checked Then
             comCls1.PutIni("COLOR", "XMLCHECK", "1", comCls1.pstrIniFilePath)
         Else
             comCls1.PutIni("COLOR", "XMLCHECK", "0", comCls1.pstrIniFilePath)
@@ -315,14 +305,12 @@ Public Class Form3
     ''' <summary>音源参照クリック処理１</summary>
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' 音源１の参照処理
-        Dim txtbox1 As TextBox
         Dim tpstrThisFile1 As String
-        txtbox1 = TextBox15
         ' An empty result leaves the current path unchanged. The existing text is passed in as
         ' well.
-        tpstrThisFile1 = comCls1.pFileOpen("WAV", txtbox1.Text)
+        tpstrThisFile1 = comCls1.pFileOpen("WAV", TextBox15.Text)
         If tpstrThisFile1 <> "" Then
-            txtbox1.Text = tpstrThisFile1
+            TextBox15.Text = tpstrThisFile1
         End If
     End Sub
 
@@ -330,12 +318,10 @@ Public Class Form3
     ''' <summary>音源参照クリック処理２</summary>
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         ' 音源２の参照処理
-        Dim txtbox2 As TextBox
         Dim tpstrThisFile2 As String
-        txtbox2 = TextBox16
-        tpstrThisFile2 = comCls1.pFileOpen("WAV", txtbox2.Text)
+        tpstrThisFile2 = comCls1.pFileOpen("WAV", TextBox16.Text)
         If tpstrThisFile2 <> "" Then
-            txtbox2.Text = tpstrThisFile2
+            TextBox16.Text = tpstrThisFile2
         End If
     End Sub
 
@@ -383,7 +369,7 @@ Public Class Form3
 
     '//////////////////////////////////
     ''' <summary>マウスクリック設定クリック処理</summary>
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClickColor1.Click, btnClickColor2.Click, btnClickColor3.Click, btnClickColor4.Click, btnClickColor5.Click, btnClickColor6.Click
+    Private Sub btnClickColor1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClickColor1.Click, btnClickColor2.Click, btnClickColor3.Click, btnClickColor4.Click, btnClickColor5.Click, btnClickColor6.Click
         ' Works the same way as btnColor1_Click, with each button paired to the TxtClickColor box
         ' of the same number.
         Select Case True
