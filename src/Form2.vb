@@ -5,7 +5,6 @@ Imports System.Text.RegularExpressions
 Public Class Form2
     Public pMode As Integer = 1
     Public pStrFile As String
-    Public pCom As New comCls1
     Private Sub Form2_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing by the user only hides the form, so its grid and data stay available to Form1;
         ' other close reasons dispose it as usual.
@@ -40,7 +39,6 @@ Public Class Form2
     Public Function csvFileModeExe(ByRef strOpenFilePath As String, Optional blnOpenFileDialog As Boolean = False) As Boolean
         On Error GoTo L0
         Dim dt As System.Data.DataTable
-        Dim i As Integer
         Dim strFile As String = ""
         If blnOpenFileDialog Then
             strFile = comCls1.pFileOpen("CSV", strOpenFilePath)
@@ -52,19 +50,17 @@ Public Class Form2
         ' not updated.
         If strFile = "" Then Return False
 
-        dt = New DataTable
         dt = CsvToTable(strFile)
         comCls1.dgvRemoveAll(DataGridView1)
         setGridViewColumns()
 
         Dim tmpArr() As String = New String() {"BunruiA", "BunruiB", "Mondai_", "Seikai_"}
         For intKomoku As Integer = 0 To tmpArr.Count - 1
-            i = intKomoku
             Dim intDt As Integer
             ' The loop index is also the fallback, so a missing BunruiB key reads CSV column 1.
             ' The ini value picks the CSV column, while the grid column is always 0 to 3.
-            If getNumFromIni("CSV", tmpArr(intKomoku), i, intDt) Then
-                TableToDgvWithNo(dt, intDt, DataGridView1, i)
+            If getNumFromIni("CSV", tmpArr(intKomoku), intKomoku, intDt) Then
+                TableToDgvWithNo(dt, intDt, DataGridView1, intKomoku)
             End If
         Next
 
@@ -78,8 +74,8 @@ L0:
     ''' <summary>
     ''' On False, intRet keeps the caller's value, so callers set their own default first.
     ''' </summary>
-    Private Function getNumFromIni(strSession As String, strKey As String, intDef As Integer, ByRef intRet As Integer) As Boolean
-        Dim sGetNum As String = comCls1.GetIni(strSession, strKey, intDef, pCom.pstrIniFilePath)
+    Private Function getNumFromIni(strSection As String, strKey As String, intDef As Integer, ByRef intRet As Integer) As Boolean
+        Dim sGetNum As String = comCls1.GetIni(strSection, strKey, intDef, comCls1.pstrIniFilePath)
         Dim tmpNum As Integer
         If Not Integer.TryParse(sGetNum, tmpNum) Then
             Return False
@@ -217,8 +213,8 @@ L0:
         comCls1.dgvRemoveAll(DataGridView1)
         setGridViewColumns()
 
-        Dim strRegPtnMondai As String = comCls1.GetIni("TXT", "TXT_TargetSep1", "", pCom.pstrIniFilePath)
-        Dim strRegPtnMondaiHd2 As String = comCls1.GetIni("TXT", "TXT_TargetSep2", "", pCom.pstrIniFilePath)
+        Dim strRegPtnMondai As String = comCls1.GetIni("TXT", "TXT_TargetSep1", "", comCls1.pstrIniFilePath)
+        Dim strRegPtnMondaiHd2 As String = comCls1.GetIni("TXT", "TXT_TargetSep2", "", comCls1.pstrIniFilePath)
         ' Each index stays -1 when its ini value is missing or not an integer, and -1 means that
         ' column is not filled.
         Dim intcntMondai = -1
@@ -230,8 +226,7 @@ L0:
         getNumFromIni("TXT", "TXT_TargetSep2_Ans", -1, intcntKaito)
         getNumFromIni("TXT", "TXT_TargetSep2_Sei", -1, intcntSeikai)
 
-        Dim tmpDt As New DataTable
-        tmpDt = RegTarget(strTarget, strRegPtnMondai)
+        Dim tmpDt As DataTable = RegTarget(strTarget, strRegPtnMondai)
         ' No block found returns False, but the grid has already been emptied.
         If tmpDt Is Nothing OrElse tmpDt.Rows.Count = 0 Then Return False
         For Row = 0 To tmpDt.Rows.Count - 1
@@ -268,7 +263,6 @@ L0:
     ''' an exception it shows the message and returns Nothing.
     ''' </summary>
     Public Shared Function RegTarget(strTarget As String, strRegTarget As String, Optional RegOption As RegexOptions = Nothing) As DataTable
-        Dim reg() As String
         On Error GoTo L0
         ' Passing RegexOptions.None also equals Nothing here, so a caller cannot ask for no
         ' options; it always gets IgnoreCase and Multiline instead.
@@ -277,21 +271,19 @@ L0:
         End If
         Dim r As New Regex(strRegTarget, RegOption)
         Dim m As Match = r.Match(strTarget)
-        ReDim Preserve reg(0)
-        Dim gcnt As Integer = 0
         Dim ResultTable As New DataTable
         Dim Row As Integer = 0
         ResultTable.Columns.Add()
         While (m.Success)
             ' A match whose group 1 is empty adds no row. A pattern with no capturing group
             ' therefore returns an empty table, because a missing group reads as "".
-            If m.Groups(1).Value.ToString = "" Then m = m.NextMatch() : Continue While
+            If m.Groups(1).Value = "" Then m = m.NextMatch() : Continue While
             ResultTable.Rows.Add()
             For cnt2 As Integer = 0 To m.Groups.Count - 1
                 ' All matches of one regex share a group count, so columns grow only while the
                 ' first row is filled.
                 If Not cnt2 < ResultTable.Columns.Count Then ResultTable.Columns.Add()
-                ResultTable.Rows(Row)(cnt2) = m.Groups(cnt2).Value.ToString
+                ResultTable.Rows(Row)(cnt2) = m.Groups(cnt2).Value
             Next
             Row += 1
             m = m.NextMatch()
@@ -301,8 +293,7 @@ L0:
 L0:
         If Err.Number <> 0 Then MessageBox.Show(Err.Description) : Err.Clear()
     End Function
-    Public Sub Button1_Click(sender As Object, e As EventArgs, Optional intQuewNo As Integer = -1) Handles Button1.Click
-        Dim dataIndexOutTarget As Integer = 6
+    Public Sub Button1_Click(sender As Object, e As EventArgs, Optional intQueNo As Integer = -1) Handles Button1.Click
         ' With no current cell in Form1's grid there is no question to store into.
         If Form1.DataGridView1.CurrentCell Is Nothing Then Exit Sub
         Dim strRtf As String
@@ -310,31 +301,26 @@ L0:
 
         Dim row As Integer = Form1.DataGridView1.CurrentCell.RowIndex
         ' Column 0 of Form1's current row holds a 1-based number, so 1 becomes grid row 0. An
-        ' intQuewNo other than -1 is already 0-based and wins.
+        ' intQueNo other than -1 is already 0-based and wins.
         Dim intIndex As Integer = Form1.DataGridView1.Rows(row).Cells(0).Value - 1
-        If intQuewNo <> -1 Then intIndex = intQuewNo
-        DataGridView1.Rows(intIndex).Cells(dataIndexOutTarget).Value = strRtf
+        If intQueNo <> -1 Then intIndex = intQueNo
+        DataGridView1.Rows(intIndex).Cells(comCls1.stcIndex_Form2Grid.Mondai).Value = strRtf
     End Sub
     Public Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        Dim indexOutTarget As Integer = 6
-        GridToRtfBox(indexOutTarget)
+        GridToRtfBox(comCls1.stcIndex_Form2Grid.Mondai)
     End Sub
-    Public Sub Button3_Click(sender As Object, e As EventArgs, Optional intQuewNo As Integer = -1) Handles Button3.Click
-        ' Column 7 takes the second rich-text answer; Button1 writes column 6.
-        Dim dataIndexOutTarget As Integer = 7
+    Public Sub Button3_Click(sender As Object, e As EventArgs, Optional intQueNo As Integer = -1) Handles Button3.Click
         If Form1.DataGridView1.CurrentCell Is Nothing Then Exit Sub
         Dim strRtf As String
         strRtf = comCls1.ConvTextFrRtf(Form1.RichTextBox1)
         Dim row As Integer = Form1.DataGridView1.CurrentCell.RowIndex
         Dim intIndex As Integer = Form1.DataGridView1.Rows(row).Cells(0).Value - 1
-        If intQuewNo <> -1 Then intIndex = intQuewNo
-        DataGridView1.Rows(intIndex).Cells(dataIndexOutTarget).Value = strRtf
+        If intQueNo <> -1 Then intIndex = intQueNo
+        DataGridView1.Rows(intIndex).Cells(comCls1.stcIndex_Form2Grid.Kaisetu).Value = strRtf
 
     End Sub
     Public Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
-        Dim indexOutTarget As Integer = 7
-
-        GridToRtfBox(indexOutTarget)
+        GridToRtfBox(comCls1.stcIndex_Form2Grid.Kaisetu)
     End Sub
     Public Sub GridToRtfBox(indexOutTarget As Integer)
         Dim row As Integer
