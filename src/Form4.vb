@@ -9,7 +9,6 @@ Public Class Form4
         Form1.fontsetting(Me.RichTextBox1)
 
         '内訳
-        Dim wUch As String
         Dim wCntMode As Integer
 
 
@@ -17,8 +16,7 @@ Public Class Form4
 
         ' loadB returns empty when no question has been answered, but the breakdown heading is
         ' still appended after it.
-        Dim strA As String = loadB()
-        RichTextBox1.Text &= strA
+        RichTextBox1.Text &= loadB()
         RichTextBox1.Text &= vbCrLf
         RichTextBox1.Text &= vbCrLf
         RichTextBox1.Text &= "～内訳～" & vbCrLf
@@ -27,8 +25,7 @@ Public Class Form4
         ' BunruiCheck picks the breakdown, 0 by default; loadA returns empty unless it is 1, 2 or
         ' 3, so then only the heading appears.
         wCntMode = comCls1.GetIni("Default", "BunruiCheck", 0, comCls1.pstrIniFilePath)
-        wUch = loadA(wCntMode)
-        RichTextBox1.Text &= wUch
+        RichTextBox1.Text &= loadA(wCntMode)
 
 
 
@@ -47,9 +44,7 @@ Public Class Form4
 
 
         'データテーブル作成
-        Dim pDt As New DataTable
-
-        pDt = comCls1.ConvTableFromDgv(Form1.DataGridView1)
+        Dim pDt As DataTable = comCls1.ConvTableFromDgv(Form1.DataGridView1)
         Dim qres = Nothing
         Select Case intCheckMode
             Case 1, 3
@@ -77,8 +72,8 @@ Public Class Form4
                            Where Maru = "○" _
                            Group By Bun Into kensu3 = Count() _
                            Select Bun, kensu3) _
-                         On Bun Equals row2.Bun Into AAA = Group _
-                    From row2 In AAA.DefaultIfEmpty() _
+                         On Bun Equals row2.Bun Into MaruGroup = Group _
+                    From row2 In MaruGroup.DefaultIfEmpty() _
                     Select Bun, ritu = (If(row2 Is Nothing, 0, row2.kensu3) * 100 / kensu)
             Case 2
                 '分野-書籍ごと
@@ -96,8 +91,8 @@ Public Class Form4
                            Where Maru = "○" _
                            Group By Bun, BunA Into kensu3 = Count() _
                            Select Bun, BunA, kensu3) _
-                         On Bun Equals row2.Bun And BunA Equals row2.BunA Into AAA = Group _
-                    From row2 In AAA.DefaultIfEmpty() _
+                         On Bun Equals row2.Bun And BunA Equals row2.BunA Into MaruGroup = Group _
+                    From row2 In MaruGroup.DefaultIfEmpty() _
                     Select Bun, BunA, ritu = (If(row2 Is Nothing, 0, row2.kensu3) * 100 / kensu)
 
         End Select
@@ -112,8 +107,6 @@ Public Class Form4
 
 
             strRow = ""
-            w1 = ""
-
             w1 = row.ritu
 
 
@@ -161,9 +154,7 @@ Public Class Form4
 
 
         'データテーブル作成
-        Dim pDt As New DataTable
-
-        pDt = comCls1.ConvTableFromDgv(Form1.DataGridView1)
+        Dim pDt As DataTable = comCls1.ConvTableFromDgv(Form1.DataGridView1)
 
 
         Dim intCnt As Integer
@@ -209,7 +200,6 @@ Public Class Form4
         strA &= "% 正解数：" & intCnt_Maru & " (現：" & intCnt & " / 全：" & intCnt_All & " )"
         strA &= vbCrLf & "総合解答時間 ： " & w_kouT
         strA &= vbCrLf & "平均解答時間 ： " & w_heiT
-        strA &= ""
 
 
         Return strA
