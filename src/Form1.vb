@@ -262,7 +262,7 @@ Public Class Form1
     ''' <summary>外部実行処理（%TEXT_FILE% は表示中の問題を書き出したファイルに置き換える）</summary>
     Private Sub gaibuExe()
         If strGaibu = "" Then Exit Sub
-        Dim strTextFile As String = Path.Combine(comCls1.pstrCrrentPath, "tempText.txt")
+        Dim strTextFile As String = Path.Combine(comCls1.pstrCurrentPath, "tempText.txt")
         File.WriteAllText(strTextFile, RichTextBox1.Text, Encoding.GetEncoding("Shift_JIS"))
         Process.Start(strGaibu, strGaibu_1.Replace("%TEXT_FILE%", strTextFile))
     End Sub

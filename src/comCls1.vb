@@ -5,8 +5,8 @@ Imports System.Windows.Forms.Design
 Public Class comCls1
     Public pstrOpenFilePath As String = ""
     Public Shared pstrIniFilePath As String = AppDomain.CurrentDomain.BaseDirectory & "setting.ini"
-    Public Shared pstrCrrentPath As String = AppDomain.CurrentDomain.BaseDirectory
-    Public Shared pstrTmpFilePath As String = System.IO.Path.Combine(pstrCrrentPath, "tempData.dat")
+    Public Shared pstrCurrentPath As String = AppDomain.CurrentDomain.BaseDirectory
+    Public Shared pstrTmpFilePath As String = System.IO.Path.Combine(pstrCurrentPath, "tempData.dat")
     Public Shared pMode_Form1 As String = stcMode_Form1.Mondai
 
     ''' <summary>
@@ -180,8 +180,7 @@ Public Class comCls1
 
     Public Shared Sub writeXml(ByVal dg As DataGridView, ByVal SaveFilePath As String)    'Form2 参照
         Dim dt As New System.Data.DataTable
-        Dim columnIndex = 0
-        For i As Integer = columnIndex To dg.Columns.Count - 1
+        For i As Integer = 0 To dg.Columns.Count - 1
             dt.Columns.Add(dg.Columns(i).Name)
         Next
 
@@ -249,7 +248,7 @@ Public Class comCls1
 
         Dim rtbs As RichTextBoxStreamType
 
-        openDlg.InitialDirectory = CStr(0)
+        openDlg.InitialDirectory = "0"
         openDlg.FileName = ""
         openDlg.AddExtension = True
         openDlg.Filter = "テキストファイル(*.txt)|*.txt|RTF(リッチテキストファイル)(*.rtf)|*.rtf|UNICODEテキストファイル(*.txt)|*.txt"
@@ -262,13 +261,10 @@ Public Class comCls1
         Select Case (openDlg.FilterIndex - 1)
             Case 0
                 rtbs = RichTextBoxStreamType.PlainText
-                Exit Select
             Case 1
                 rtbs = RichTextBoxStreamType.RichText
-                Exit Select
             Case 2
                 rtbs = RichTextBoxStreamType.UnicodePlainText
-                Exit Select
         End Select
         RichTextBox1.LoadFile(openDlg.FileName, rtbs)
 
@@ -291,7 +287,7 @@ Public Class comCls1
         Else
             lFind = 0
 
-            Dim intTotalOutpu As Integer = 0
+            Dim intTotalOutput As Integer = 0
 
             'テキストボックスにある特定文字列をハイライト
             Do
@@ -302,9 +298,9 @@ Public Class comCls1
                 ' The next search starts one character after the match, so overlapping hits are
                 ' found, e.g. "aa" in "aaa" at 0 and 1.
                 lFind = lFind + 1 '後方へ移動
-                intTotalOutpu = intTotalOutpu + 1
+                intTotalOutput = intTotalOutput + 1
                 '10文超えたらカットする
-            Loop While intTotalOutpu <= 10
+            Loop While intTotalOutput <= 10
 
             ' Find and Select leave the last match selected. This moves the caret back to the
             ' start; the REG variant below does not.
@@ -330,7 +326,7 @@ Public Class comCls1
         Else
             lFind = 0
 
-            Dim intTotalOutpu As Integer = 0
+            Dim intTotalOutput As Integer = 0
 
             'テキストボックスにある特定文字列をハイライト
             Do
@@ -339,9 +335,9 @@ Public Class comCls1
                 objTextBox.Select(lFind, strTarget.Length)
                 objTextBox.SelectionColor = setColor
                 lFind = lFind + 1 '後方へ移動
-                intTotalOutpu = intTotalOutpu + 1
+                intTotalOutput = intTotalOutput + 1
                 '10文超えたらカットする
-            Loop While intTotalOutpu <= 10
+            Loop While intTotalOutput <= 10
         End If
 
     End Sub
@@ -371,12 +367,11 @@ Public Class comCls1
         Dim uriSample As New Uri(dirBase, strAbsPath)
 
         Dim uriRelative As Uri = dirBase.MakeRelativeUri(uriSample)
-        Console.WriteLine(dirBase.MakeRelativeUri(uriSample).ToString())
+        Console.WriteLine(uriRelative.ToString())
 
         ' MakeRelativeUri escapes characters and uses "/". For example, "b%20c/d.txt" becomes "b
         ' c\d.txt". A plus sign in a path is a plus sign, so it is kept from UrlDecode's space.
-        Dim ret As String = UrlDecode(uriRelative.ToString().Replace("+", "%2B"), Encoding.UTF8).Replace("/"c, "\"c)
-        Return ret
+        Return UrlDecode(uriRelative.ToString().Replace("+", "%2B"), Encoding.UTF8).Replace("/"c, "\"c)
     End Function
 
 
@@ -438,7 +433,7 @@ Public Class comCls1
                 bytChar.CopyTo(result, result.Length - bytChar.Length)
             End If
         Next
-        Return enc.GetString(result.ToArray(), 0, result.Count())
+        Return enc.GetString(result)
     End Function
 
     '表示文字列とRtfコード相互変換-------------------------------------------------
@@ -465,14 +460,14 @@ Public Class comCls1
             MessageBox.Show(ex.Message)
 
         Finally
-            If Not Object.Equals(sr, Nothing) Then
+            If sr IsNot Nothing Then
                 sr.Close()
                 sr.Dispose()
             End If
             File.Delete(pstrTmpFilePath)
         End Try
 
-        Return ret.ToString
+        Return ret
     End Function
     ''' <summary>
     ''' テキストを一時保存→読込み→リッチテキストボックスにセット
@@ -505,7 +500,7 @@ Public Class comCls1
             MessageBox.Show(ex.Message)
 
         Finally
-            If Not Object.Equals(sw, Nothing) Then
+            If sw IsNot Nothing Then
                 sw.Close()
                 sw.Dispose()
             End If
