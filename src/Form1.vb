@@ -197,7 +197,8 @@ Public Class Form1
     End Sub
 
     Private Sub 定型文を開くToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 定型文を開くToolStripMenuItem.Click
-        If Form2.main(pCom.pstrOpenFilePath, True) Then Call setForm1Grid()
+        ' 問題ブロックのないファイルは False でも一覧が空になっているので、行数が違えば合わせる
+        If Form2.main(pCom.pstrOpenFilePath, True) OrElse Form2.DataGridView1.Rows.Count <> DataGridView1.Rows.Count Then Call setForm1Grid()
     End Sub
 
     Private Sub XMLを開くToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles XMLを開くToolStripMenuItem.Click

@@ -49,6 +49,13 @@ Public Class FileTests
 
         UseIni("[TXT]", "TXT_TargetSep1=^Z(.+)$", "TXT_TargetSep2=(.)")
         Assert.False(Forms.Form2.main(strTxt))
+
+        ' メニューの「定型文を開く」で問題のないファイルを開くと、メイン一覧も空になり、解答ボタンは何もしない
+        OpenThreeCsv("[TXT]", "TXT_TargetSep1=^Z(.+)$", "TXT_TargetSep2=(.)")
+        ChooseFileInNextDialog(strTxt)
+        Forms.Form1.定型文を開くToolStripMenuItem.PerformClick()
+        Assert.Equal(0, Forms.Form1.DataGridView1.Rows.Count)
+        Forms.Form1.Button1.PerformClick()
     End Sub
 
     <Fact>

@@ -65,31 +65,10 @@ Public Class RightClickTests
         OpenThreeCsv()
         Dim strRtf As String = Path.Combine(NewDir(), "q.rtf")
         File.WriteAllText(strRtf, "{\rtf1\ansi{\fonttbl{\f0 Arial;}}\f0 loaded {\b text}\par}")
-        ' ダイアログが開いたら、利用者と同じく RTF の種類を選び、ファイル名を入れて開く
-        Dim objTimer As New Timer With {.Interval = 300}
-        AddHandler objTimer.Tick, Sub()
-                                      Dim objDialog As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal)
-                                      If objDialog Is Nothing Then Exit Sub
-                                      objTimer.Stop()
-                                      Dim objControls As Control() = AllControls(objDialog).ToArray()
-                                      Dim objCombos = objControls.OfType(Of ComboBox)()
-                                      objCombos.First(Function(c) c.Items.Cast(Of Object).Any(Function(o) o.ToString().Contains("*.rtf"))).SelectedIndex = 1
-                                      objCombos.First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = strRtf
-                                      objDialog.AcceptButton.PerformClick()
-                                  End Sub
-        objTimer.Start()
+        ChooseFileInNextDialog(strRtf, "*.rtf")
         Forms.Form1.読込ToolStripMenuItem.PerformClick()
         Assert.Equal("loaded text", Forms.Form1.RichTextBox1.Text.TrimEnd())
     End Sub
-
-    Private Iterator Function AllControls(objParent As Control) As IEnumerable(Of Control)
-        For Each objChild As Control In objParent.Controls
-            Yield objChild
-            For Each objGrandChild As Control In AllControls(objChild)
-                Yield objGrandChild
-            Next
-        Next
-    End Function
 
     Private Sub WriteScript(strFile As String, strBody As String)
         File.WriteAllText(strFile, "#!/bin/sh" & vbLf & strBody & vbLf)

@@ -78,6 +78,36 @@ Friend Module TestHelper
         Return File.ReadAllBytes(strFile)
     End Function
 
+    ''' <summary>
+    ''' 次に開くファイルダイアログで、利用者と同じく種類（strType を含むもの。省略時は既定のまま）を選び、
+    ''' ファイル名を入れて開く
+    ''' </summary>
+    Friend Sub ChooseFileInNextDialog(strFile As String, Optional strType As String = Nothing)
+        Dim objTimer As New Timer With {.Interval = 300}
+        AddHandler objTimer.Tick, Sub()
+                                      Dim objDialog As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal)
+                                      If objDialog Is Nothing Then Exit Sub
+                                      objTimer.Stop()
+                                      Dim objCombos As ComboBox() = AllControls(objDialog).OfType(Of ComboBox)().ToArray()
+                                      If strType IsNot Nothing Then
+                                          Dim objTypes As ComboBox = objCombos.First(Function(c) c.Items.Cast(Of Object).Any(Function(o) o.ToString().Contains(strType)))
+                                          objTypes.SelectedIndex = objTypes.Items.Cast(Of Object).TakeWhile(Function(o) Not o.ToString().Contains(strType)).Count()
+                                      End If
+                                      objCombos.First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = strFile
+                                      objDialog.AcceptButton.PerformClick()
+                                  End Sub
+        objTimer.Start()
+    End Sub
+
+    Private Iterator Function AllControls(objParent As Control) As IEnumerable(Of Control)
+        For Each objChild As Control In objParent.Controls
+            Yield objChild
+            For Each objGrandChild As Control In AllControls(objChild)
+                Yield objGrandChild
+            Next
+        Next
+    End Function
+
     ''' <summary>グリッドの全セルを文字列で取り出す</summary>
     Friend Function Cells(dgv As DataGridView) As String()()
         Return dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value)).ToArray()).ToArray()
